@@ -1,0 +1,67 @@
+''' <summary>The jobs that need no focus controller.</summary>
+Public Class WindowTests
+    <Fact>
+    Public Sub StartOpensTheWindowReady()
+        Using window = OpenWindow()
+            Assert.True(window.Visible)
+            Assert.Equal(SerialPort.GetPortNames().Length > 0, Find(Of Button)(window, "connect_button").Enabled)
+            Assert.Equal("CONNECT", Find(Of Button)(window, "connect_button").Text)
+            Assert.Equal({"SP1", "SP2", "SP3", "SP4", "SP5"},
+                         {1, 2, 3, 4, 5}.Select(Function(n) Find(Of Button)(window, "SetPoint" & n & "Btn").Text))
+            Assert.Equal("FULL", Find(Of ComboBox)(window, "StepBox").Text)
+            Assert.Equal("250", Find(Of ComboBox)(window, "SpeedBox").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OnTopAndGhost()
+        Using window = OpenWindow()
+            Find(Of CheckBox)(window, "topBox1").Checked = True
+            Find(Of CheckBox)(window, "ghostBox1").Checked = True
+            Assert.True(window.TopMost)
+            Assert.Equal(0.6, window.Opacity, 2)
+            Find(Of CheckBox)(window, "topBox1").Checked = False
+            Find(Of CheckBox)(window, "ghostBox1").Checked = False
+            Assert.False(window.TopMost)
+            Assert.Equal(1.0, window.Opacity, 2)
+        End Using
+    End Sub
+
+    Private Function LoadSetPoints(ByVal window As Form) As String
+        DialogFileName = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(DialogFileName, "Near 120" & vbLf & """Broken""x 5" & vbLf & "Far 4500" & vbLf)
+        Click(window, "FileLoadButton")
+        Return DialogFileName
+    End Function
+
+    <Fact>
+    Public Sub LoadSetsLabelsAndSkipsMalformedLines()
+        Using window = OpenWindow()
+            LoadSetPoints(window)
+            Assert.Equal({"Near", "Far", "SP3", "SP4", "SP5"},
+                         {1, 2, 3, 4, 5}.Select(Function(n) Find(Of Button)(window, "SetPoint" & n & "Btn").Text))
+            Assert.Contains(Messages, Function(m) m.StartsWith("Line ") AndAlso m.EndsWith("is not valid and will be skipped."))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesEverySetPoint()
+        Using window = OpenWindow()
+            LoadSetPoints(window)
+            DialogFileName = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+            Click(window, "FileSaveButton")
+            Assert.Equal({"SP1 120", "SP2 4500", "SP3 0", "SP4 0", "SP5 0"}, IO.File.ReadAllLines(DialogFileName))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HelpButtonOpensHelp()
+        Using window = OpenWindow()
+            window.GetType().GetMethod("OnHelpButtonClicked", BindingFlags.NonPublic Or BindingFlags.Instance).
+                Invoke(window, {New ComponentModel.CancelEventArgs()})
+            Dim help = Application.OpenForms.OfType(Of Global.Focuser.HelpForm)().Single()
+            Assert.Contains("GOTO", Find(Of TextBox)(help, "HelpTextBox").Text)
+            help.Close()
+        End Using
+    End Sub
+End Class
