@@ -303,7 +303,7 @@ Public Class Focuser
                 SpeedBox.SelectedIndex = 2
             ElseIf Speed = 16 Then
                 SpeedBox.SelectedIndex = 3
-            ElseIf Speed = 20 Then
+            ElseIf Speed = 32 Then
                 SpeedBox.SelectedIndex = 4
             End If
             timer1.Enabled = True
