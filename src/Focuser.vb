@@ -46,7 +46,7 @@ Public Class Focuser
             Try
                 ' With a 2000 ms ReadTimeout, each port that never answers holds the scan for
                 ' about 2 s. The timeout lands in the Catch below.
-                If SelectedSerial.ReadTo("#") <> 0 Then 'if we get a response to the serial
+                If SelectedSerial.ReadTo("#") <> "" Then 'if we get a response to the serial
                     SerialListBox.Items.Add(port)  'add it to the list.
                     portCount += 1
                     NoValidFocusers = False
