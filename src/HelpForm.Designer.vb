@@ -33,6 +33,7 @@ Partial Class HelpForm
         Me.HelpTextBox.ReadOnly = True
         Me.HelpTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.HelpTextBox.TabIndex = 0
+        Me.HelpTextBox.TabStop = False
         Me.HelpTextBox.Text = "CONNECT / DISCONNECT: opens or closes the port chosen in the port list." & vbCrLf & _
             "REFRESH: lists only the ports that answer like a focus controller." & vbCrLf & _
             "GOTO: moves to the position typed beside it (decimal, 0 or more)." & vbCrLf & _
