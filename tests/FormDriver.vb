@@ -1,10 +1,10 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Drives the Focuser window as a user would: finds its controls by name, lets its message loop run
 ''' (timer1 ticks there), answers its modal message boxes and file dialogs, and starts or stops the
 ''' focus controller stand-in that stubs/focus-controller.sh built.
 ''' </summary>
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Module FormDriver
     Public Const Port As String = "/dev/ttyACM0"
     ''' <summary>The texts of the message boxes answered since the window opened.</summary>

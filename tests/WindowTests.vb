@@ -27,12 +27,11 @@ Public Class WindowTests
         End Using
     End Sub
 
-    Private Function LoadSetPoints(ByVal window As Form) As String
+    Private Sub LoadSetPoints(ByVal window As Form)
         DialogFileName = IO.Path.GetTempFileName()
         IO.File.WriteAllText(DialogFileName, "Near 120" & vbLf & """Broken""x 5" & vbLf & "Far 4500" & vbLf)
         Click(window, "FileLoadButton")
-        Return DialogFileName
-    End Function
+    End Sub
 
     <Fact>
     Public Sub LoadSetsLabelsAndSkipsMalformedLines()
