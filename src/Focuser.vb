@@ -360,7 +360,7 @@ Public Class Focuser
             SerialRxString = ReceiveString()
             CountBox.Text = CType(UInt32.Parse(SerialRxString, System.Globalization.NumberStyles.HexNumber), String)
             Position = UInt32.Parse(SerialRxString, System.Globalization.NumberStyles.HexNumber)
-            SelectedSerial.DiscardInBuffer()
+            If SelectedSerial.IsOpen = True Then SelectedSerial.DiscardInBuffer()
             TransmitString(":GI#")
 
             SerialRxString = ReceiveString()
@@ -371,7 +371,7 @@ Public Class Focuser
                 IsMoving = True
                 StopButton.Enabled = True
             End If
-            SelectedSerial.DiscardInBuffer()
+            If SelectedSerial.IsOpen = True Then SelectedSerial.DiscardInBuffer()
         End If
     End Sub
 

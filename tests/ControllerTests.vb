@@ -35,6 +35,10 @@ Public Class ControllerTests
             Assert.True(WaitFor(Function() Find(Of Button)(window, "StopButton").Enabled))
             Assert.InRange(CInt(Text(window, "CountBox")), 0, 299)
             Assert.True(WaitForPosition(window, "300"))
+            PauseController(True)
+            Assert.True(WaitFor(Function() Text(window, "connect_button") = "CONNECT"))
+            PauseController(False)
+            Assert.Equal("The operation has timed out.", Messages.First())
         End Using
     End Sub
 

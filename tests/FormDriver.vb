@@ -96,6 +96,12 @@ Module FormDriver
         Assert.True(WaitFor(Function() IO.File.Exists(Port), 5000))
     End Sub
 
+    ''' <summary>Stops the stand-in from answering, or lets it go on, without closing its port.</summary>
+    Sub PauseController(ByVal paused As Boolean)
+        Process.Start(New ProcessStartInfo("pkill", If(paused, "-STOP", "-CONT") & " -f ""^mono " &
+            Environment.GetEnvironmentVariable("FOCUSER_STANDIN") & """") With {.UseShellExecute = False}).WaitForExit()
+    End Sub
+
     Sub StopController()
         Process.Start(New ProcessStartInfo("pkill", "-f PTY,link=" & Port) With {.UseShellExecute = False}).WaitForExit()
         Assert.True(WaitFor(Function() Not IO.File.Exists(Port), 5000))
