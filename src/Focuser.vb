@@ -96,9 +96,7 @@ Public Class Focuser
 
         If SelectedSerial.IsOpen = True Then
             TransmitString(":GP#")
-            ' This reads directly instead of through ReceiveString, so the reply is not logged to
-            ' SerialDataBox.
-            SerialRxString = SelectedSerial.ReadTo("#")
+            SerialRxString = ReceiveString()
             ' UInteger plus Integer is evaluated as Long, so a negative result survives until the
             ' clamp. Position "0005" with a jog of -10 gives -5, which becomes 0, and ":SN0000#"
             ' is sent.

@@ -65,6 +65,11 @@ Public Class ControllerTests
                 Click(window, jog.Item1)
                 Assert.True(WaitForPosition(window, jog.Item2), jog.Item1)
             Next
+            PauseController(True)
+            Click(window, "button_lp")
+            PauseController(False)
+            Assert.Equal("CONNECT", Text(window, "connect_button"))
+            Assert.Contains("The operation has timed out.", Messages)
         End Using
     End Sub
 
