@@ -318,8 +318,8 @@ Public Class Focuser
     Private Sub goto_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles goto_button.Click
         'Moves the Focuser to new position based on GO to text box
         If SelectedSerial.IsOpen = True Then
-            Dim goto_step As Integer = Integer.Parse(goto_textbox.Text)
-            If goto_step < 0 Then
+            Dim goto_step As Integer
+            If Not Integer.TryParse(goto_textbox.Text, goto_step) OrElse goto_step < 0 Then
                 MessageBox.Show("Value Must be Greater than 0")
                 goto_textbox.Text = CType(0, String)
                 goto_step = 0

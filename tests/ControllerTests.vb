@@ -43,12 +43,14 @@ Public Class ControllerTests
     End Sub
 
     <Fact>
-    Public Sub GotoMovesToTheTypedDecimalPositionAndRefusesNegative()
+    Public Sub GotoMovesToTheTypedDecimalPositionAndRefusesOthers()
         Using window = Connect()
-            Find(Of TextBox)(window, "goto_textbox").Text = "-5"
-            Click(window, "goto_button")
-            Assert.Equal("0", Text(window, "goto_textbox"))
-            Assert.True(WaitFor(Function() Messages.Contains("Value Must be Greater than 0")))
+            For Each refused In {"-5", "abc"}
+                Find(Of TextBox)(window, "goto_textbox").Text = refused
+                Click(window, "goto_button")
+                Assert.Equal("0", Text(window, "goto_textbox"))
+            Next
+            Assert.True(WaitFor(Function() Messages.Where(Function(m) m = "Value Must be Greater than 0").Count() = 2))
             Find(Of TextBox)(window, "goto_textbox").Text = "300"
             Click(window, "goto_button")
             Assert.True(WaitForPosition(window, "300"))
