@@ -505,6 +505,10 @@ Public Class Focuser
                     currentRow = currentRow + 1
                 Catch oneParameter
                     MsgBox("Line " & oneParameter.Message & "is not valid and will be skipped.")
+                Catch ex As Exception When TypeOf ex Is IndexOutOfRangeException OrElse
+                        TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                    ' One field, a position that is not a number from 0 up, or a seventh set point.
+                    MsgBox("Line """ & String.Join(" ", currentField) & """ is not valid and will be skipped.")
                 End Try
             End While
             MyReader.Close()

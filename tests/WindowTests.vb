@@ -29,7 +29,8 @@ Public Class WindowTests
 
     Private Sub LoadSetPoints(ByVal window As Form)
         DialogFileName = IO.Path.GetTempFileName()
-        IO.File.WriteAllText(DialogFileName, "Near 120" & vbLf & """Broken""x 5" & vbLf & "Far 4500" & vbLf)
+        IO.File.WriteAllText(DialogFileName, String.Join(vbLf, "Near 120", """Broken""x 5", "Lonely", "Mid abc", "Far 4500",
+                                                         "A 1", "B 2", "C 3", "D 4", "E 5"))
         Click(window, "FileLoadButton")
     End Sub
 
@@ -37,9 +38,9 @@ Public Class WindowTests
     Public Sub LoadSetsLabelsAndSkipsMalformedLines()
         Using window = OpenWindow()
             LoadSetPoints(window)
-            Assert.Equal({"Near", "Far", "SP3", "SP4", "SP5"},
+            Assert.Equal({"Near", "Far", "A", "B", "C"},
                          {1, 2, 3, 4, 5}.Select(Function(n) Find(Of Button)(window, "SetPoint" & n & "Btn").Text))
-            Assert.Contains(Messages, Function(m) m.StartsWith("Line ") AndAlso m.EndsWith("is not valid and will be skipped."))
+            Assert.Equal(4, Messages.Where(Function(m) m.StartsWith("Line ") AndAlso m.EndsWith("is not valid and will be skipped.")).Count())
         End Using
     End Sub
 
@@ -49,7 +50,7 @@ Public Class WindowTests
             LoadSetPoints(window)
             DialogFileName = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
             Click(window, "FileSaveButton")
-            Assert.Equal({"SP1 120", "SP2 4500", "SP3 0", "SP4 0", "SP5 0"}, IO.File.ReadAllLines(DialogFileName))
+            Assert.Equal({"SP1 120", "SP2 4500", "SP3 1", "SP4 2", "SP5 3"}, IO.File.ReadAllLines(DialogFileName))
         End Using
     End Sub
 
