@@ -266,6 +266,7 @@ Public Class Focuser
                 SelectedSerial.Open()
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Exit Sub
             End Try
 
             EnableButtons(True)
