@@ -481,11 +481,10 @@ Public Class Focuser
     End Sub
 
     Protected Sub FileLoadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileLoadButton.Click
-        Dim currentRow, i As Integer
+        Dim currentRow As Integer
         Dim currentField() As String
-        Dim oneParameter As Microsoft.VisualBasic.FileIO.MalformedLineException
+        Dim malformedLine As Microsoft.VisualBasic.FileIO.MalformedLineException
         currentRow = 0
-        i = 0
 
         If OpenFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser = _
@@ -504,8 +503,8 @@ Public Class Focuser
                     ' currentRow advances only after a line is stored, so a malformed line is
                     ' skipped and later lines move up one slot.
                     currentRow = currentRow + 1
-                Catch oneParameter
-                    MsgBox("Line " & oneParameter.Message & "is not valid and will be skipped.")
+                Catch malformedLine
+                    MsgBox("Line " & malformedLine.Message & "is not valid and will be skipped.")
                 Catch ex As Exception When TypeOf ex Is IndexOutOfRangeException OrElse
                         TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
                     ' One field, a position that is not a number from 0 up, or a seventh set point.
