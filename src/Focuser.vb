@@ -12,7 +12,7 @@ Public Class Focuser
     Private Temperature As Single
     Private Position As UInt32
     Private Speed As Integer
-    Private IsFull As Boolean
+    Private IsHalf As Boolean
     Private IsMoving As Boolean
     Private NoValidFocusers As Boolean
     ''' <summary>
@@ -282,10 +282,10 @@ Public Class Focuser
             TransmitString(":GH#")
             ' A reply of 255 ("FF") is shown as HALF, and anything else as FULL.
             If Integer.Parse(ReceiveString, System.Globalization.NumberStyles.HexNumber) = 255 Then
-                IsFull = 1
+                IsHalf = True
                 StepBox.Text = "HALF"
             Else
-                IsFull = 0
+                IsHalf = False
                 StepBox.Text = "FULL"
             End If
             'check speed
