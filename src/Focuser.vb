@@ -415,7 +415,7 @@ Public Class Focuser
         JogButton(-1000)
     End Sub
 
-    Private Sub LightSliderBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LightSliderBar.ValueChanged
+    Private Sub LightSliderBar_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LightSliderBar.ValueChanged
         Dim SliderValue As Integer = (LightSliderBar.Value)
         TransmitString(":SB") ' Set brightness value
         ' LightSliderBar's Maximum is 255, so X2 always gives two digits. For example, 128 becomes
