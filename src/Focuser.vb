@@ -180,8 +180,8 @@ Public Class Focuser
     ''' </summary>
     Public Sub TransmitString(ByVal StringData As String)
         Try
-            SelectedSerial.Write(StringData.ToString)
-            SerialDataBox.AppendText(StringData.ToString & " ")
+            SelectedSerial.Write(StringData)
+            SerialDataBox.AppendText(StringData & " ")
         Catch ex As Exception
         End Try
     End Sub
@@ -199,7 +199,7 @@ Public Class Focuser
                 ' would otherwise start another read on the dead port.
                 timer1.Enabled = False
                 ' The caller gets "0", so its hex parse still succeeds and yields zero.
-                ReceiveString = 0
+                ReceiveString = "0"
                 Try
                     SelectedSerial.Close()
                 Catch
@@ -277,7 +277,7 @@ Public Class Focuser
             TransmitString(":GB#") ' Get brightness value
             ' Setting Value raises LightSliderBar's ValueChanged handler, which sends this
             ' brightness straight back with ":SB".
-            LightSliderBar.Value = CInt(Int16.Parse(ReceiveString, System.Globalization.NumberStyles.HexNumber))
+            LightSliderBar.Value = Int16.Parse(ReceiveString, System.Globalization.NumberStyles.HexNumber)
             'check for half mode
             TransmitString(":GH#")
             ' A reply of 255 ("FF") is shown as HALF, and anything else as FULL.
@@ -322,7 +322,7 @@ Public Class Focuser
             Dim goto_step As Integer
             If Not Integer.TryParse(goto_textbox.Text, goto_step) OrElse goto_step < 0 Then
                 MessageBox.Show("Value Must be Greater than 0")
-                goto_textbox.Text = CType(0, String)
+                goto_textbox.Text = "0"
                 goto_step = 0
             Else  'If appropriate move to the step
                 TransmitString(":SN")
@@ -416,11 +416,10 @@ Public Class Focuser
     End Sub
 
     Private Sub LightSliderBar_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LightSliderBar.ValueChanged
-        Dim SliderValue As Integer = (LightSliderBar.Value)
         TransmitString(":SB") ' Set brightness value
         ' LightSliderBar's Maximum is 255, so X2 always gives two digits. For example, 128 becomes
         ' "80".
-        TransmitString(SliderValue.ToString("X2"))
+        TransmitString(LightSliderBar.Value.ToString("X2"))
         TransmitString("#")
     End Sub
 
