@@ -1,4 +1,4 @@
-''' <summary>The jobs that talk to the focus controller, each against a fresh stand-in.</summary>
+''' <summary>What the window does through the focus controller, each test against a fresh stand-in.</summary>
 Public Class ControllerTests
     Public Sub New()
         RestartController()

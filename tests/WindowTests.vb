@@ -1,4 +1,4 @@
-''' <summary>The jobs that need no focus controller.</summary>
+''' <summary>What the window does with no focus controller.</summary>
 Public Class WindowTests
     <Fact>
     Public Sub StartOpensTheWindowReady()
